@@ -8,69 +8,6 @@ Namespace ASP
 Partial Public Class pharmacystore_porequest_aspx
     Inherits Global.PharmacyStore_PORequest
 
-    '''<summary>
-    '''RptAddItems control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents RptAddItems As Global.System.Web.UI.WebControls.Repeater
-
-    '''<summary>
-    '''lblitem control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents lblitem As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''txtqty control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtqty As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    '''<summary>
-    '''txtFree control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtFree As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    '''<summary>
-    '''txtRate control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtRate As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    '''<summary>
-    '''lbltotal control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents lbltotal As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''drpSuplr control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents drpSuplr As Global.System.Web.UI.WebControls.DropDownList
-
     Public Sub __DataBinding__control126(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim container As RepeaterItem
         Dim target As HtmlInputText = CType(sender, HtmlInputText)

@@ -6,6 +6,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Partial Public Class pharmacystore_porequest_aspx
         Inherits Global.PharmacyStore_PORequest
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' These fields are Shared, so the string resource and dependency list are loaded once for

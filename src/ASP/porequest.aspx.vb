@@ -7,7 +7,7 @@ Imports System.Web.UI.WebControls
 Imports System.Web.UI.HtmlControls
 Imports System.Globalization
 Imports System.Web
-Imports DatamateFx40.Mediware.CAS.Core
+Imports Cylaza.Sysatro.CAS.Core
 
 Namespace ASP
 Partial Public Class pharmacystore_porequest_aspx
