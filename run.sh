@@ -1,13 +1,18 @@
 #!/usr/bin/env bash
-# ./run.sh start : installs what this machine lacks, builds, starts PostgreSQL with the schema and serves the site.
+# ./run.sh start : installs what this machine lacks, builds, starts PostgreSQL with the schema and serves the site on
+#                  127.0.0.1:$PORT (8080 unless set) through nginx and fastcgi-mono-server4 (on $FASTCGI_PORT, 9000).
 # ./run.sh test  : the same on a new, empty database, then runs the tests (they load tests/seed.sql).
 set -euo pipefail
 cd "$(dirname "$0")"
 mode=${1:-start}
+port=${PORT:-8080}
+fastcgi_port=${FASTCGI_PORT:-9000}
 
 need=()
 command -v mono >/dev/null || need+=(mono-complete)
 command -v pg_ctlcluster >/dev/null || need+=(postgresql)
+command -v fastcgi-mono-server4 >/dev/null || need+=(mono-fastcgi-server4)
+command -v nginx >/dev/null || need+=(nginx)
 if [ ${#need[@]} -gt 0 ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null
@@ -17,7 +22,7 @@ dotnet build src/App.vbproj -nologo -v q
 
 # PostgreSQL: the first cluster on this machine, with the role and database that web.config names.
 read -r version cluster _ < <(pg_lsclusters -h | head -n 1)
-pg_ctlcluster "$version" "$cluster" start 2>/dev/null || true
+pg_ctlcluster "$version" "$cluster" start >/dev/null 2>&1 || true
 psql_admin() { su postgres -c "psql -q -v ON_ERROR_STOP=1 $*"; }
 psql_admin "-tc \"SELECT 1 FROM pg_roles WHERE rolname = 'pharmacy'\"" | grep -q 1 ||
     psql_admin "-c \"CREATE ROLE pharmacy LOGIN PASSWORD 'pharmacy'\""
@@ -28,6 +33,41 @@ if ! psql_admin "-tc \"SELECT 1 FROM pg_database WHERE datname = 'pharmacy'\"" |
     psql_admin "-c 'CREATE DATABASE pharmacy OWNER pharmacy'"
     PGPASSWORD=pharmacy psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -U pharmacy -d pharmacy -f src/Schema.sql
 fi
+
+# The site: nginx on 127.0.0.1:$port hands every request to fastcgi-mono-server4, which serves site/.
+run=$PWD/.run
+mkdir -p "$run"
+[ -f "$run/nginx.pid" ] && kill "$(cat "$run/nginx.pid")" 2>/dev/null || true
+pkill -f "fastcgi-mono-server4.exe .*/socket=tcp:127.0.0.1:$fastcgi_port" || true
+sleep 1
+cat > "$run/nginx.conf" <<CONF
+pid $run/nginx.pid;
+error_log $run/nginx-error.log;
+events {}
+http {
+    access_log off;
+    client_body_temp_path $run;
+    fastcgi_temp_path $run;
+    server {
+        listen 127.0.0.1:$port;
+        root $PWD/site;
+        location / {
+            fastcgi_split_path_info ^(.+\.aspx)(/.*)\$;
+            fastcgi_pass 127.0.0.1:$fastcgi_port;
+            include /etc/nginx/fastcgi_params;
+            fastcgi_param PATH_INFO \$fastcgi_path_info;
+            fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
+        }
+    }
+}
+CONF
+nginx -c "$run/nginx.conf" -p "$run/"
+setsid fastcgi-mono-server4 /applications=/:"$PWD/site" /socket=tcp:127.0.0.1:$fastcgi_port > "$run/mono.log" 2>&1 < /dev/null &
+for _ in $(seq 60); do
+    curl -sf -o /dev/null "http://127.0.0.1:$port/SignIn.aspx" && break
+    sleep 1
+done
+echo "The PO Request page: http://127.0.0.1:$port/PharmacyStore/PORequest.aspx"
 
 if [ "$mode" = test ]; then
     dotnet test tests/App.Tests.vbproj -nologo
