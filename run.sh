@@ -27,7 +27,7 @@ psql_admin() { su postgres -c "psql -q -v ON_ERROR_STOP=1 $*"; }
 psql_admin "-tc \"SELECT 1 FROM pg_roles WHERE rolname = 'pharmacy'\"" | grep -q 1 ||
     psql_admin "-c \"CREATE ROLE pharmacy LOGIN PASSWORD 'pharmacy'\""
 if [ "$mode" = test ]; then
-    psql_admin "-c 'DROP DATABASE IF EXISTS pharmacy'"
+    psql_admin "-c 'DROP DATABASE IF EXISTS pharmacy WITH (FORCE)'"
 fi
 if ! psql_admin "-tc \"SELECT 1 FROM pg_database WHERE datname = 'pharmacy'\"" | grep -q 1; then
     psql_admin "-c 'CREATE DATABASE pharmacy OWNER pharmacy'"
