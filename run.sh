@@ -37,7 +37,7 @@ fi
 # The site: nginx on 127.0.0.1:$port hands every request to fastcgi-mono-server4, which serves site/.
 run=$PWD/.run
 mkdir -p "$run"
-[ -f "$run/nginx.pid" ] && kill "$(cat "$run/nginx.pid")" 2>/dev/null || true
+pkill -f "nginx: master process nginx -c .*/\.run/nginx\.conf" || true
 pkill -f "fastcgi-mono-server4.exe .*/socket=tcp:127.0.0.1:$fastcgi_port" || true
 sleep 1
 cat > "$run/nginx.conf" <<CONF
