@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # ./run.sh start : installs what this machine lacks, builds, starts PostgreSQL with the schema and serves the site on
 #                  127.0.0.1:$PORT (8080 unless set) through nginx and fastcgi-mono-server4 (on $FASTCGI_PORT, 9000).
-# ./run.sh test  : the same on a new, empty database, then runs the tests (they load tests/seed.sql).
+# ./run.sh test  : the same on a new, empty database, with Chromium, then runs the tests (they load tests/seed.sql).
 set -euo pipefail
 cd "$(dirname "$0")"
 mode=${1:-start}
@@ -13,12 +13,22 @@ command -v mono >/dev/null || need+=(mono-complete)
 command -v pg_ctlcluster >/dev/null || need+=(postgresql)
 command -v fastcgi-mono-server4 >/dev/null || need+=(mono-fastcgi-server4)
 command -v nginx >/dev/null || need+=(nginx)
+packages="libjs-jquery libjs-jquery-ui libjs-jquery-ui-theme-cupertino"
+[ "$mode" = test ] && packages="$packages chromium chromium-driver"
+for package in $packages; do
+    dpkg -s $package >/dev/null 2>&1 || need+=($package)
+done
 if [ ${#need[@]} -gt 0 ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null
 fi
 
 dotnet build src/App.vbproj -nologo -v q
+# jQuery, jQuery UI and its cupertino theme, from Debian's packages, where the page links them.
+install -D -t site/Scripts /usr/share/javascript/jquery/jquery.min.js /usr/share/javascript/jquery-ui/jquery-ui.min.js
+mkdir -p site/jqueryui/css/cupertino
+cp /usr/share/javascript/jquery-ui-themes/cupertino/jquery-ui.min.css site/jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css
+cp -r /usr/share/javascript/jquery-ui-themes/cupertino/images site/jqueryui/css/cupertino/
 
 # PostgreSQL: the first cluster on this machine, with the role and database that web.config names.
 read -r version cluster _ < <(pg_lsclusters -h | head -n 1)
