@@ -46,6 +46,11 @@ Public Class PageTests
         Assert.Equal("", Show("PR", Day(-10), "M2"))
     End Sub
 
+    ''' <summary>Whether the first item row's image is hidden by its style.</summary>
+    Private Function ImageHidden(ByVal id As String) As Boolean
+        Return browser.Html.Substring(browser.Html.IndexOf("_" & id & "_")).Split(">"c)(0).Replace(" ", "").Contains("display:none")
+    End Function
+
     <Fact>
     Public Sub DisplayListsTheIndentsItemsAndHidesTheChoiceOfQuotedOnes()
         browser.SignIn("U1", "H1", "ST1")
@@ -57,10 +62,10 @@ Public Class PageTests
             {form(firstRow & "TxtItembind"), form(firstRow & "TxtItembindhidden"), form(firstRow & "TxtQtybind"), form(firstRow & "TxtFQtybind"),
              form(firstRow & "txtRatebind"), form(firstRow & "txtAmt"), form(firstRow & "hidSelectedSupplierTax"),
              form(firstRow & "hidSelectedSupplierPURTaxPer"), form(firstRow & "hidSelectedSupplierFreeTax"), form(firstRow & "hidIndentDate")})
-        Assert.DoesNotContain("display:none", browser.Html.Substring(browser.Html.IndexOf("_imgmanual_")).Split(">"c)(0).Replace(" ", ""))
+        Assert.Equal({False, False}, {ImageHidden("imgmanual"), ImageHidden("imgSetForAll")})
         Display("5")
         Assert.Equal("Bright Meds", browser.Fields()(browser.Names("txtSupplierbind")(0)))
-        Assert.Contains("display:none", browser.Html.Substring(browser.Html.IndexOf("_imgmanual_")).Split(">"c)(0).Replace(" ", ""))
+        Assert.Equal({True, True}, {ImageHidden("imgmanual"), ImageHidden("imgSetForAll")})
     End Sub
 
     <Fact>
