@@ -286,7 +286,7 @@ Partial Class PharmacyStore_PORequest
                                 dblTaxOnAmount = (PreQuoDetDTO.NumQuantity + PreQuoDetDTO.NumFreeQuantity) * PreQuoDetDTO.NumRate - PreQuoDetDTO.NumDiscAmount
                             ElseIf strTaxOnAmount = "F" Then
                                 dblTaxOnAmount = PreQuoDetDTO.NumFreeQuantity * PreQuoDetDTO.NumRate - PreQuoDetDTO.NumDiscAmount
-                            ElseIf strTaxOnAmount = "F" Then
+                            Else
                                 dblTaxOnAmount = PreQuoDetDTO.NumNetAmount
                             End If
                             PreQuoDetDTO.NumTaxAmount = dblTaxOnAmount * 0.01 * Val(Trim(CType(rptItemAdd.FindControl("hidSelectedSupplierPURTaxPer"), HtmlInputHidden).Value))
@@ -335,6 +335,8 @@ Partial Class PharmacyStore_PORequest
             End If
             Return True
         Catch ex As Exception
+            objgenFun.RunScript(Me, "ShowError('Error','Error On save');", True)
+            objgenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
         End Try
 

@@ -94,6 +94,10 @@ Public Class PageTests
         Assert.Equal(2L, TestDatabase.Scalar("SELECT count(*) FROM quotation_link WHERE qu_no = 'QU000002' AND su_code = 'S1' AND inc_slno = 1"))
         Assert.Equal("IN002", ListedIndents())
         Assert.Equal("IN001,IN005", Show("PR", Day(-1), "-1"))
+        TestDatabase.Scalar("UPDATE tax SET txc_freeqtytax = 'N' WHERE tx_code = 'T1'")
+        Display("3")
+        Assert.Contains("ShowError('Info','Data saved Successfully');", Save(True, 1))
+        Assert.Equal(6.25D, CDec(TestDatabase.Scalar("SELECT tax_amount FROM quotation_item WHERE quo_slno = 3")))
     End Sub
 
     <Fact>

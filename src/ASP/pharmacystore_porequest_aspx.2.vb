@@ -20,7 +20,7 @@ Namespace ASP
             target.Value = Convert.ToString(Container.DataItem("DAC_DESC"), CultureInfo.CurrentCulture)
             ' Only an INC_MARK of exactly "Y" locks the box. Browsers do not post back disabled
             ' inputs, so the server receives no value for the description of marked rows.
-            target.Disabled = (Container.DataItem("INC_MARK") = "Y")
+            target.Disabled = (Convert.ToString(Container.DataItem("INC_MARK")) = "Y")
         End Sub
 
         <DebuggerNonUserCode()>

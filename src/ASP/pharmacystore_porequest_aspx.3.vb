@@ -477,9 +477,8 @@ Partial Public Class pharmacystore_porequest_aspx
         Dim target As System.Web.UI.HtmlControls.HtmlTableCell
         target = CType(sender, System.Web.UI.HtmlControls.HtmlTableCell)
         container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-        ' This tooltip on the net value cell is taken from INN_DISPER, the discount percent
-        ' column, and not from ActAmt.
-        target.Attributes.Add("title", System.Convert.ToString(container.DataItem("INN_DISPER"), System.Globalization.CultureInfo.CurrentCulture))
+        ' The tooltip on the net value cell shows the same net amount as txtNetVal and hdnNetVal.
+        target.Attributes.Add("title", System.Convert.ToString(If(CDbl(Val(container.DataItem("ActAmt"))) > 0, If(IsDBNull(container.DataItem("ActAmt")) = False, FormatNumber(CDbl(container.DataItem("ActAmt")), hidTotalDecimal.Value.Trim), ""), 0), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -28,7 +28,7 @@ Partial Public Class pharmacystore_porequest_aspx
         ' The visible date is always formatted dd/MM/yyyy. It comes from the same IND_DATE that
         ' the hidden field below stores unformatted, so the two strings can differ for the same
         ' row.
-        target.SetDataBoundString(0, System.Convert.ToString(IIf(Not IsDBNull(Container.DataItem("IND_DATE")), New GenFunction().GetDateString(CDate(Container.DataItem("IND_DATE")), "dd/MM/yyyy"), ""), System.Globalization.CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, System.Convert.ToString(If(Not IsDBNull(Container.DataItem("IND_DATE")), New GenFunction().GetDateString(CDate(Container.DataItem("IND_DATE")), "dd/MM/yyyy"), ""), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control28() As System.Web.UI.HtmlControls.HtmlInputHidden
@@ -182,7 +182,7 @@ Partial Public Class pharmacystore_porequest_aspx
         Container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
         ' Only an exact "Y" in INC_MARK shows "Yes". Every other value shows "No", and the raw
         ' code is still kept in the hdnmark hidden field of the same cell.
-        target.SetDataBoundString(0, System.Convert.ToString(If(Container.DataItem("INC_MARK") = "Y", "Yes", "No"), System.Globalization.CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, System.Convert.ToString(If(System.Convert.ToString(Container.DataItem("INC_MARK")) = "Y", "Yes", "No"), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control36() As System.Web.UI.HtmlControls.HtmlInputHidden
@@ -302,7 +302,7 @@ Partial Public Class pharmacystore_porequest_aspx
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
         ' Unlike the mark column, a re-request value other than "Y" shows an empty cell, not "No".
-        target.SetDataBoundString(0, System.Convert.ToString(If(Container.DataItem("INC_REREQUEST") = "Y", "Yes", ""), System.Globalization.CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, System.Convert.ToString(If(System.Convert.ToString(Container.DataItem("INC_REREQUEST")) = "Y", "Yes", ""), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control41() As System.Web.UI.HtmlControls.HtmlTableCell
