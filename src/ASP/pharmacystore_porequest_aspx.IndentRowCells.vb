@@ -1,19 +1,13 @@
-Imports System.Data
-Imports System.Data.SqlClient
-Imports System.Web.Services
-Imports System.Web.Script.Services
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
 Imports System.Web.UI.HtmlControls
 Imports System.Globalization
-Imports System.Web
 Imports Cylaza.Sysatro.CAS.Core
 
 Namespace ASP
 Partial Public Class pharmacystore_porequest_aspx
     Inherits Global.PharmacyStore_PORequest
 
-#Region "grdpend INITMEDI"
     ''' <summary>
     ''' Runs once per repeater row while that row is data-bound. Each Container.DataItem lookup is
     ''' late-bound by column name, so a renamed or missing column fails at bind time, not at compile
@@ -322,7 +316,6 @@ Partial Public Class pharmacystore_porequest_aspx
         Container = CType(target.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
         target.Attributes("data-indno") = System.Convert.ToString(Container.DataItem("INC_SLNO"), System.Globalization.CultureInfo.CurrentCulture)
     End Sub
-#End Region
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control44() As System.Web.UI.HtmlControls.HtmlInputText
         Dim target As New System.Web.UI.HtmlControls.HtmlInputText
@@ -390,7 +383,7 @@ Partial Public Class pharmacystore_porequest_aspx
         ' The style value has a line break embedded in it, which CSS treats as whitespace. The red
         ' left border marks the field, and display: none keeps it hidden when the page first
         ' renders.
-        target.Attributes("style") = "border-left: 3px solid red;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                width: 91%; display: none;"
+        target.Attributes("style") = "border-left: 3px solid red;" & vbCrLf & "                                                width: 91%; display: none;"
         target.Attributes("class") = "authrty"
         ' Unlike the supplier controls, the authority text box has a data-binding handler, so its
         ' content can differ per row.

@@ -1,7 +1,4 @@
-Imports System.Data.SqlClient
-Imports System.Web.UI.Control
 Imports System.Web.UI
-Imports Cylaza.Sysatro.CAS.Core
 Namespace ASP
 Partial Public Class pharmacystore_porequest_aspx
     Inherits Global.PharmacyStore_PORequest
