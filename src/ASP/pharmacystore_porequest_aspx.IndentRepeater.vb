@@ -67,7 +67,7 @@ Namespace ASP
             Dim __ctrl1 As HtmlInputText
             Dim __ctrl2 As DataBoundLiteralControl
             Dim __ctrl3 As HtmlInputHidden
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             __ctrl1 = Me.__BuildControl__control48()
             __parser.AddParsedSubObject(__ctrl1)
@@ -103,7 +103,7 @@ Namespace ASP
             Dim __ctrl As HtmlTableCell = New HtmlTableCell("td")
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: center;")
             Dim __ctrl1 As HtmlInputCheckBox
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             __ctrl1 = Me.__BuildControl__control52()
             __parser.AddParsedSubObject(__ctrl1)
@@ -139,7 +139,7 @@ Namespace ASP
             Dim __ctrl As HtmlTableCell = New HtmlTableCell("td")
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: center;")
             Dim __ctrl1 As HtmlImage
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             __ctrl1 = Me.__BuildControl__control54()
             __parser.AddParsedSubObject(__ctrl1)
@@ -199,7 +199,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control14(ByVal __ctrl As Control)
             Dim __ctrl1 As HtmlTableRow
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                <body>" & vbCrLf & "                                    "))
             __ctrl1 = Me.__BuildControl__control15()
             __parser.AddParsedSubObject(__ctrl1)
@@ -208,7 +208,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control55(ByVal __ctrl As Control)
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             ' The footer only closes the table. The opening tag must come from the header
             ' template, so changing either template means keeping the pair matched.
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                </table>" & vbCrLf & "                            "))
@@ -333,7 +333,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "")
             __ctrl.ID = "thindno"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Indent#" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -344,7 +344,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "")
             __ctrl.ID = "thitem"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Item" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -355,7 +355,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "")
             __ctrl.ID = "thcomb"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Combination" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -366,7 +366,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "")
             __ctrl.ID = "thmanuf"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Manufacturer" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -379,7 +379,7 @@ Namespace ASP
             ' values below them.
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thstorestk"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Store Stock" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -390,7 +390,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thlocstock"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Loc.Stock" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -401,7 +401,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thqty"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Quantity" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -412,7 +412,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thFree"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Free" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -423,7 +423,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thRate"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Rate" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -434,7 +434,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "th1"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Amt" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -445,7 +445,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "th2"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Disc(%)" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -456,7 +456,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "th3"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Net Amt" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -467,7 +467,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;")
             __ctrl.ID = "thSales"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Sales Qty" & vbCrLf & "                                            "))
             Return __ctrl
         End Function
@@ -478,7 +478,7 @@ Namespace ASP
             __ctrl.TemplateControl = Me
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "")
             __ctrl.ID = "thsup"
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                Supplier" & vbCrLf & "                                            "))
             Return __ctrl
         End Function

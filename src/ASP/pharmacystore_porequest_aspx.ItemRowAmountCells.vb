@@ -34,7 +34,7 @@ Partial Public Class pharmacystore_porequest_aspx
         ' rendered client ID unique, so script must look cells up within their row.
         __ctrl.ID = "tdqty"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         ' These literals only keep the indentation of the page markup. Removing them changes
@@ -99,7 +99,7 @@ Partial Public Class pharmacystore_porequest_aspx
         __ctrl.Attributes.Add("style", "text-align: right;")
         __ctrl.ID = "tdFree"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
@@ -159,7 +159,7 @@ Partial Public Class pharmacystore_porequest_aspx
         __ctrl.Attributes.Add("style", "text-align: right;")
         __ctrl.ID = "tdRate"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
@@ -244,7 +244,7 @@ Partial Public Class pharmacystore_porequest_aspx
         __ctrl.Attributes.Add("style", "")
         __ctrl.ID = "tdAmt"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
@@ -345,7 +345,7 @@ Partial Public Class pharmacystore_porequest_aspx
         __ctrl.Attributes.Add("style", "")
         __ctrl.ID = "tdDiscPer"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
@@ -448,7 +448,7 @@ Partial Public Class pharmacystore_porequest_aspx
         __ctrl.Attributes.Add("style", "")
         __ctrl.ID = "tdNetValue"
 
-        Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))

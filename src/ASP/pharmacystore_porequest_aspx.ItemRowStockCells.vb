@@ -239,7 +239,7 @@ Partial Class pharmacystore_porequest_aspx
 
         Dim parser As System.Web.UI.IParserAccessor
 
-        parser = CType(ctrl, System.Web.UI.IParserAccessor)
+        parser = ctrl
 
         ' The literal whitespace controls reproduce the markup's line breaks and indentation.
         ' Children render in the order they are added, so the hidden fields appear in the HTML in
@@ -445,7 +445,7 @@ Partial Class pharmacystore_porequest_aspx
 
         Dim parser As System.Web.UI.IParserAccessor
 
-        parser = CType(ctrl, System.Web.UI.IParserAccessor)
+        parser = ctrl
 
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
 
@@ -517,7 +517,7 @@ Partial Class pharmacystore_porequest_aspx
 
         Dim parser As System.Web.UI.IParserAccessor
 
-        parser = CType(ctrl, System.Web.UI.IParserAccessor)
+        parser = ctrl
 
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
 
@@ -593,7 +593,7 @@ Partial Class pharmacystore_porequest_aspx
 
         Dim parser As System.Web.UI.IParserAccessor
 
-        parser = CType(ctrl, System.Web.UI.IParserAccessor)
+        parser = ctrl
 
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
 
@@ -654,7 +654,7 @@ Partial Class pharmacystore_porequest_aspx
 
         Dim parser As System.Web.UI.IParserAccessor
 
-        parser = CType(ctrl, System.Web.UI.IParserAccessor)
+        parser = ctrl
 
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
 

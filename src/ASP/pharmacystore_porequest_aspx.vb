@@ -386,10 +386,9 @@ Namespace ASP
         Public Sub __DataBinding__control19(ByVal sender As Object, ByVal e As EventArgs)
             Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
             Dim item As RepeaterItem = CType(hidden.BindingContainer, RepeaterItem)
-            Dim dataItem As Object = item.DataItem
             ' The data item is indexed late-bound by column name, so the bound source must expose
             ' "INC_SLNO" or binding throws. A DBNull value converts to an empty string.
-            hidden.Value = Convert.ToString(dataItem("INC_SLNO"), CultureInfo.CurrentCulture)
+            hidden.Value = Convert.ToString(item.DataItem("INC_SLNO"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -414,8 +413,7 @@ Namespace ASP
         Public Sub __DataBinding__control21(ByVal sender As Object, ByVal e As EventArgs)
             Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
             Dim item As RepeaterItem = CType(hidden.BindingContainer, RepeaterItem)
-            Dim dataItem As Object = item.DataItem
-            hidden.Value = Convert.ToString(dataItem("US_CODE"), CultureInfo.CurrentCulture)
+            hidden.Value = Convert.ToString(item.DataItem("US_CODE"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -430,8 +428,7 @@ Namespace ASP
         Public Sub __DataBinding__control22(ByVal sender As Object, ByVal e As EventArgs)
             Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
             Dim item As RepeaterItem = CType(hidden.BindingContainer, RepeaterItem)
-            Dim dataItem As Object = item.DataItem
-            hidden.Value = Convert.ToString(dataItem("QU_NO"), CultureInfo.CurrentCulture)
+            hidden.Value = Convert.ToString(item.DataItem("QU_NO"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -466,11 +463,9 @@ Namespace ASP
         Public Sub __DataBinding__control17(ByVal sender As Object, ByVal e As EventArgs)
             Dim cell As HtmlTableCell = CType(sender, HtmlTableCell)
             Dim item As RepeaterItem = CType(cell.BindingContainer, RepeaterItem)
-            Dim attributeName As String = "data-indno"
-            Dim dataItem As Object = item.DataItem
             ' This cell and the indent-number cell both put INC_SLNO in data-indno, not IN_NO, so
             ' a click on either cell yields the same key.
-            CType(cell, IAttributeAccessor).SetAttribute(attributeName, Convert.ToString(dataItem("INC_SLNO"), CultureInfo.CurrentCulture))
+            CType(cell, IAttributeAccessor).SetAttribute("data-indno", Convert.ToString(item.DataItem("INC_SLNO"), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -487,9 +482,7 @@ Namespace ASP
             Dim item As RepeaterItem = CType(literal.BindingContainer, RepeaterItem)
             ' Slot 0 is the only bound position in this literal. It shows IN_NO between the two
             ' whitespace strings.
-            Dim index As Integer = 0
-            Dim dataItem As Object = item.DataItem
-            literal.SetDataBoundString(index, Convert.ToString(dataItem("IN_NO"), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(0, Convert.ToString(item.DataItem("IN_NO"), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -504,10 +497,9 @@ Namespace ASP
         Public Sub __DataBinding__control25(ByVal sender As Object, ByVal e As EventArgs)
             Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
             Dim item As RepeaterItem = CType(hidden.BindingContainer, RepeaterItem)
-            Dim dataItem As Object = item.DataItem
             ' IN_NO is both shown as text and kept in this hidden input, so script can read it
             ' without parsing the cell's text.
-            hidden.Value = Convert.ToString(dataItem("IN_NO"), CultureInfo.CurrentCulture)
+            hidden.Value = Convert.ToString(item.DataItem("IN_NO"), CultureInfo.CurrentCulture)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -531,9 +523,7 @@ Namespace ASP
         Public Sub __DataBinding__control23(ByVal sender As Object, ByVal e As EventArgs)
             Dim cell As HtmlTableCell = CType(sender, HtmlTableCell)
             Dim item As RepeaterItem = CType(cell.BindingContainer, RepeaterItem)
-            Dim attributeName As String = "data-indno"
-            Dim dataItem As Object = item.DataItem
-            CType(cell, IAttributeAccessor).SetAttribute(attributeName, Convert.ToString(dataItem("INC_SLNO"), CultureInfo.CurrentCulture))
+            CType(cell, IAttributeAccessor).SetAttribute("data-indno", Convert.ToString(item.DataItem("INC_SLNO"), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>
