@@ -78,7 +78,6 @@ Partial Class PharmacyStore_PORequest
         End If
         rptIndentAuthorize.DataSource = dtIndentAuthorizeDetails
         rptIndentAuthorize.DataBind()
-        Dim scripttochk As String = ""
         If rptIndentAuthorize.Items.Count > 0 Then
             If cmbListType.Value = "PE" Then
                 objErr.RunScript(Me, "$('#rptIndentAuthorize_chkselect_0').click();", True)
@@ -100,11 +99,11 @@ Partial Class PharmacyStore_PORequest
 
             Dim objIndentAuthorizeBLL As IndentAuthorizeBLL
             objIndentAuthorizeBLL = New IndentAuthorizeBLL()
-            Dim obj As Object = PrepareQuotationAndSave()
+            Dim quotationSaved As Boolean = PrepareQuotationAndSave()
             Dim listQuoLink As New List(Of StoreQuotationLinking)
-            If obj = True Then
+            If quotationSaved = True Then
                 For Each RptItem As RepeaterItem In RptAddItems.Items
-                    If CType(RptItem.FindControl("hidQuotSlno"), HtmlInputHidden).Value.Trim().Trim().Length > 0 Then
+                    If CType(RptItem.FindControl("hidQuotSlno"), HtmlInputHidden).Value.Trim().Length > 0 Then
                         Dim QuoLink As New StoreQuotationLinking
                         With QuoLink
                             .INC_SLNO = CType(RptItem.FindControl("txtindnobind"), HtmlInputText).Value.Trim()
@@ -216,20 +215,18 @@ Partial Class PharmacyStore_PORequest
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
             listitsuppl.Add(New ItemSupplier)
             Return ""
-        Finally
-
         End Try
 
     End Function
 
     Sub selectSupplier()
         Dim medicinebll As IndentPreparationBLL = New IndentPreparationBLL()
-        Dim itcode As New DataTable
+        Dim dtSupplier As New DataTable
         Dim itname As String = ""
         Try
-            itcode = medicinebll.GetSupplier(itname, "", "", "PO")
-            If itcode.Rows.Count > 0 Then
-                drpSuplr.DataSource = itcode
+            dtSupplier = medicinebll.GetSupplier(itname, "", "", "PO")
+            If dtSupplier.Rows.Count > 0 Then
+                drpSuplr.DataSource = dtSupplier
                 drpSuplr.DataTextField = "SUC_NAME"
                 drpSuplr.DataValueField = "SU_CODE"
                 drpSuplr.DataBind()
@@ -242,16 +239,12 @@ Partial Class PharmacyStore_PORequest
         End Try
 
     End Sub
-    Public Function PrepareQuotationAndSave()
+    Public Function PrepareQuotationAndSave() As Boolean
         Dim objgenFun As New GenFunction()
         Dim IndentSelected As Boolean = False
         Dim PreQuoDTO As StoreQuotationDTO, PreQuoDetDTO As StoreQuotationDetlDTO, listDetlDTO As List(Of StoreQuotationDetlDTO)
         Dim preQuoDtoSaved As StoreQuotationDTO
-        Dim itcode1, disc1 As String
         Try
-            Dim iCount As Integer = 0
-            itcode1 = ""
-            disc1 = ""
             listDetlDTO = New List(Of StoreQuotationDetlDTO)
             For Each rptItem As RepeaterItem In rptIndentAuthorize.Items
                 If CType(rptItem.FindControl("chkSelect"), HtmlInputCheckBox).Checked = True Then
@@ -308,7 +301,7 @@ Partial Class PharmacyStore_PORequest
                     End If
                 Next
                 PreQuoDTO.Quodate = DateTime.Now
-                PreQuoDTO.SuCode = disc1
+                PreQuoDTO.SuCode = ""
                 PreQuoDTO.QuoType = "T"
                 PreQuoDTO.QuoExpiryDate = DateTime.Now.AddDays(30)
                 PreQuoDTO.UserCode = Session("UserCode")
